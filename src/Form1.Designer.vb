@@ -43,6 +43,7 @@ Partial Class Form1
         'TextBox1
         '
         Me.TextBox1.ContextMenuStrip = Me.ContextMenuStrip2
+        Me.TextBox1.ContextMenu = Nothing
         Me.TextBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TextBox1.Location = New System.Drawing.Point(13, 30)
         Me.TextBox1.Multiline = True

@@ -106,7 +106,7 @@ Public Class Form1
             Dim fileReader As String
             fileReader = System.IO.File.ReadAllText(loc & "\dict.dat")
             Dim arr = fileReader.Split(",")
-            For Each str In arrStr
+            For Each str As String In arrStr
                 Dim word = str
                 ' Stripping the stops and commas lets "john," match the saved entry "John".
                 word = Trim(word.Replace(".", "")) 'replace fullstop
