@@ -20,32 +20,15 @@ Public Class FormTests
         form.TextBox1.SelectionLength = word.Length
     End Sub
 
-    <Fact>
-    Public Sub UpperCaseButton()
-        form.TextBox1.Text = "hello world"
-        form.Button1.PerformClick()
-        Assert.Equal("HELLO WORLD", form.TextBox1.Text)
-    End Sub
-
-    <Fact>
-    Public Sub LowerCaseButton()
-        form.TextBox1.Text = "Hello WORLD"
-        form.Button2.PerformClick()
-        Assert.Equal("hello world", form.TextBox1.Text)
-    End Sub
-
-    <Fact>
-    Public Sub MixCaseButton()
+    <Theory>
+    <InlineData("Button1", "HELLO WORLD")>
+    <InlineData("Button2", "hello world")>
+    <InlineData("Button3", "Hello World")>
+    <InlineData("Button5", "")>
+    Public Sub CaseButtons(ByVal button As String, ByVal expected As String)
         form.TextBox1.Text = "hello WORLD"
-        form.Button3.PerformClick()
-        Assert.Equal("Hello World", form.TextBox1.Text)
-    End Sub
-
-    <Fact>
-    Public Sub ClearTextButton()
-        form.TextBox1.Text = "hello world"
-        form.Button5.PerformClick()
-        Assert.Equal("", form.TextBox1.Text)
+        CType(form.Controls(button), Button).PerformClick()
+        Assert.Equal(expected, form.TextBox1.Text)
     End Sub
 
     <Fact>
