@@ -67,12 +67,12 @@ Public Class FormTests
     <Fact>
     Public Sub SaveAsNameRefusesANameSavedAlready()
         IO.File.WriteAllText(dictPath, "John," & vbCrLf)
-        Dim dialogs As New List(Of String)
+        Dim dialogs As Integer = 0
         Dim closer As New Timer With {.Interval = 200}
         AddHandler closer.Tick, Sub()
                                     For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
                                         If open IsNot form Then
-                                            dialogs.Add(open.Text)
+                                            dialogs += 1
                                             open.Close()
                                         End If
                                     Next
@@ -81,7 +81,7 @@ Public Class FormTests
         SelectWord("i met JOHN today", "JOHN")
         form.SaveAsNameToolStripMenuItem.PerformClick()
         closer.Dispose()
-        Assert.Single(dialogs)
+        Assert.Equal(1, dialogs)
         Assert.Equal("John," & vbCrLf, IO.File.ReadAllText(dictPath))
         Assert.False(form.Label1.Visible)
     End Sub
