@@ -64,17 +64,18 @@ Public Class Form1
             arrStr = sentArray.Split(" ")
             words = String.Empty
             writeLine = String.Empty
+            BCflag = 1
 
             ' Lowering the text first means only the flagged letters end up upper case.
             TextBox1.Text = TextBox1.Text.ToLower
             For Each ch In TextBox1.Text
                 dst = ch
-                ' WordCount is 0 only for the first character, so the text always starts with a
-                ' capital.
+                ' BCflag starts at 1 and WordCount is 0 only for the first character, so the text
+                ' always starts with a capital, even after leading spaces.
                 If BCflag = 1 Or WordCount = 0 Then
                     ' Only letters after 'a' (97) are shifted by 32 to upper case, e.g. 'j' (106)
                     ' becomes 'J' (74); already upper-case letters are left alone.
-                    If Asc(ch) > 96 Then
+                    If Asc(ch) > 96 And Char.IsLetter(ch) Then
                         dst = Chr(Asc(ch) - 32)
                         BCflag = 0
                     End If
@@ -86,12 +87,13 @@ Public Class Form1
                 Asc(ch) > 32 And Asc(ch) < 65 Or _
                 Asc(ch) > 122 And Asc(ch) < 127 Then
                     BCflag = 1
-                    ' These marks do not end a sentence, so they clear the flag again.
+                    ' These marks do not end a sentence, so they clear the flag again. Asc gives 63
+                    ' for a character outside the code page as well; only a real "?" ends a sentence.
                     If Asc(ch) = 44 Or Asc(ch) = 58 Or Asc(ch) = 59 Or _
                      Asc(ch) = 61 Or Asc(ch) = 96 Or Asc(ch) = 44 Or _
-                     Asc(ch) = 33 Or Asc(ch) = 39 Or Asc(ch) = 63 Then
+                     Asc(ch) = 39 Or Asc(ch) = 63 And ch <> "?" Then
                         'Chr(44) = "," Chr(58) = ":"  Chr(59) = ";" Chr(61) = "=" Chr(96) = "`"
-                        'Chr(33) = "!" Chr(39) = "'" Chr(63) = "?"
+                        'Chr(39) = "'"
                         BCflag = 0
                     End If
                 End If
@@ -118,7 +120,7 @@ Public Class Form1
                     dictword = word2.Trim()
                     If word <> "" Then
                         If dictword.ToUpper = word.ToUpper Then
-                            TextBox1.Text = TextBox1.Text.Replace(word, dictword)
+                            TextBox1.Text = Regex.Replace(TextBox1.Text, "(?<!\w)" & Regex.Escape(word) & "(?!\w)", Function(m) dictword)
                         End If
                     End If
                 Next

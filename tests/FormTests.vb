@@ -33,9 +33,9 @@ Public Class FormTests
 
     <Fact>
     Public Sub ParagraphTextWithoutDictionary()
-        form.TextBox1.Text = "i met JOHN. he said hi, ok"
+        form.TextBox1.Text = "i met JOHN. he said hi, ok? yes! fine"
         form.Button4.PerformClick()
-        Assert.Equal("I met john. He said hi, ok", form.TextBox1.Text)
+        Assert.Equal("I met john. He said hi, ok? Yes! Fine", form.TextBox1.Text)
     End Sub
 
     <Fact>
@@ -48,8 +48,9 @@ Public Class FormTests
     <Theory>
     <InlineData("i met JOHN. he said hi", "I met John. He said hi")>
     <InlineData("i met john, he said hi", "I met John, he said hi")>
+    <InlineData("i met al totally", "I met Al totally")>
     Public Sub ParagraphTextGivesSavedNamesTheirCase(ByVal text As String, ByVal expected As String)
-        IO.File.WriteAllText(dictPath, "Mary," & vbCrLf & "John," & vbCrLf)
+        IO.File.WriteAllText(dictPath, "Mary," & vbCrLf & "John," & vbCrLf & "Al," & vbCrLf)
         form.TextBox1.Text = text
         form.Button4.PerformClick()
         Assert.Equal(expected, form.TextBox1.Text)
