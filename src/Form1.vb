@@ -49,7 +49,7 @@ Public Class Form1
         TextBox1.Text = StrConv(TextBox1.Text, VbStrConv.ProperCase)
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim BCflag, WordCount As Integer
+        Dim BCflag, CharCount As Integer
         Dim sentanceCap, sentArray As String
         Dim words, writeLine As String
         Dim ch As Char
@@ -70,9 +70,9 @@ Public Class Form1
             TextBox1.Text = TextBox1.Text.ToLower
             For Each ch In TextBox1.Text
                 dst = ch
-                ' BCflag starts at 1 and WordCount is 0 only for the first character, so the text
+                ' BCflag starts at 1 and CharCount is 0 only for the first character, so the text
                 ' always starts with a capital, even after leading spaces.
-                If BCflag = 1 Or WordCount = 0 Then
+                If BCflag = 1 Or CharCount = 0 Then
                     ' Only letters after 'a' (97) are shifted by 32 to upper case, e.g. 'j' (106)
                     ' becomes 'J' (74); already upper-case letters are left alone.
                     If Asc(ch) > 96 And Char.IsLetter(ch) Then
@@ -97,7 +97,7 @@ Public Class Form1
                         BCflag = 0
                     End If
                 End If
-                WordCount += 1
+                CharCount += 1
                 words &= dst
             Next
 
