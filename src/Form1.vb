@@ -56,8 +56,6 @@ Public Class Form1
         Dim arrStr() As String
         Dim dst As Char
 
-        TextBox1.Text = StrConv(TextBox1.Text, VbStrConv.None)
-
         Try
             sentanceCap = Trim(TextBox1.Text.ToLower)
             sentArray = Replace(sentanceCap, Chr(13), " ")
@@ -152,7 +150,6 @@ Public Class Form1
     Private Sub HScrollBar1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HScrollBar1.ValueChanged
         Dim size As String
         Dim number As Integer
-        HScrollBar1.Value.ToString()
         size = HScrollBar1.Value
         number = Val(size)
         ' The slider can reach 0, and a 0 point font cannot be created, so 1 is the minimum size.
