@@ -58,7 +58,7 @@ Public Class Form1
 
         Try
             sentanceCap = Trim(TextBox1.Text.ToLower)
-            sentArray = Replace(sentanceCap, Chr(13), " ")
+            sentArray = Replace(sentanceCap, vbCr, " ")
             arrStr = sentArray.Split(" ")
             words = String.Empty
             writeLine = String.Empty
